@@ -297,7 +297,7 @@ Public Class frmMain
         End If
         Try
             While CInt(treeMain.Nodes(i).Text.Substring(2, 3)) = i + 1
-                If i = iCDIndex Then
+                If i + 1 = iCDIndex Then
                     Return False
                 End If
                 i += 1

@@ -109,6 +109,33 @@ Public Class frmReadCD
         Me.lblHelp.Text = ""
     End Sub
 
+    ''' <summary>
+    ''' Hands the checked drives, the name and the CD index to frmMain.ReadSelectedDevices, which
+    ''' runs on T1 while tmrMarshal_Tick waits to add the new node.
+    ''' </summary>
+    Private Sub btnReadCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadCD.Click
+        If lstDrives.CheckedItems.Count < 1 Then
+            MsgLog("Select a device to read!", True)
+            Exit Sub
+        End If
+        If Not OBJfrmMain.CheckValidCDIndex(CInt(numCDIndex.Value)) Then
+            MsgLog("CD index " & numCDIndex.Value & " is already in the collection!", True)
+            Exit Sub
+        End If
+        MySettings.Devices = New Collection
+        For Each itmDrive As ListViewItem In lstDrives.CheckedItems
+            ' The drive's root, as "D:\" on Windows.
+            MySettings.Devices.Add(itmDrive.Tag & System.IO.Path.DirectorySeparatorChar)
+        Next
+        MySettings.sNodeName = txtName.Text
+        Me.Visible = False
+        bT1StateIsON = True
+        T1 = New System.Threading.Thread(AddressOf OBJfrmMain.ReadSelectedDevices)
+        OBJfrmMain.btnStopThread.Enabled = True
+        OBJfrmMain.tmrMarshal.Enabled = True
+        T1.Start()
+    End Sub
+
     Private Sub txtName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter here starts the read as if Read were clicked.

@@ -23,6 +23,7 @@ Module modDriveInfo
       oitmDrive = New ListViewItem
       If GetDriveType(oDrive.Path) = 5 Then
         oitmDrive.Text = oDrive.DriveLetter
+        oitmDrive.Tag = oDrive.Path
         If oDrive.VolumeName.ToString <> "" Then
           sFreeSpace = "[" & oDrive.VolumeName.ToString & "]"
         Else : sFreeSpace = ""

@@ -19,6 +19,12 @@ Module modMain
   End Class
   '******************************************************************************************************\
   '**
+  ' The cover fonts and colours come before the forms: frmPrintCover's constructor draws with them.
+  Public fntTitle As New Font("Ariel", 22, FontStyle.Bold)
+  Public colorTitle As Color = Color.Red
+  Public fntFolder As New Font("Ariel", 14, FontStyle.Regular)
+  Public colorFolder As Color = Color.Black
+
   Public OBJfrmMain As New frmMain
   Public OBJfrmReadCD As New frmReadCD
   Public OBJfrmNewCollection As New frmNewCollection
@@ -36,11 +42,6 @@ Module modMain
   Public bNeedSave As Boolean = False
   Public nodNewNode As TreeNode
   Public xmlDocument As New XmlDocument
-
-  Public fntTitle As New Font("Ariel", 22, FontStyle.Bold)
-  Public colorTitle As Color = Color.Red
-  Public fntFolder As New Font("Ariel", 14, FontStyle.Regular)
-  Public colorFolder As Color = Color.Black
 
   Public sDBFileName As String
 
