@@ -247,6 +247,13 @@ Public Class frmMain
 
         MsgLog("Item renamed.", False)
     End Sub
+    ''' <summary>
+    ''' CountItems and ReadFolder run on T1 and step the bar through Invoke, as it is painted on the
+    ''' form's thread.
+    ''' </summary>
+    Private Sub AddProgressMaximum()
+        prgMain.Maximum += 1
+    End Sub
     Private Sub CountItems(ByVal sFolder As String)
         'We should ignore error in this small counting process, 
         'we can trick the progress bar by calculation but that would annoy the user for very large CDs
@@ -275,9 +282,7 @@ Public Class frmMain
                 Next
             End If
             If bFileShouldRead Then
-                With prgMain
-                    .Maximum += 1
-                End With
+                prgMain.Invoke(New MethodInvoker(AddressOf AddProgressMaximum))
             End If
         Next
         For Each DrNext In DrInfo.GetDirectories
@@ -440,9 +445,7 @@ Public Class frmMain
                     nodTmpNode = New TreeNode(DrTmp.Name & sDefaultExtraInfoString)
                     nodTmpNode.ImageIndex = 1
                     nodRoot.Nodes.Add(nodTmpNode)
-                    With prgMain
-                        .Value += 1
-                    End With
+                    prgMain.Invoke(Sub() prgMain.Value += 1)
                 End If
             Next
             ' The folder total is added only when both minutes and seconds are non-zero. For

@@ -18,7 +18,7 @@ Namespace csMovieLibraryPro
           m_Width = oFile.Properties.VideoWidth
           m_Height = oFile.Properties.VideoHeight
         End Using
-      Catch ex As TagLib.UnsupportedFormatException
+      Catch ex As Exception
       End Try
       If m_Width > 0 Then Exit Sub
       For Each oDirectory As Directory In ImageMetadataReader.ReadMetadata(filename)
