@@ -13,4 +13,33 @@ Friend Module TestSetup
       File.Copy(sFile, StartupFile("Icons/" & Path.GetFileName(sFile)), True)
     Next
   End Sub
+
+  Function DataFile(ByVal sName As String) As String
+    Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", sName)
+  End Function
+
+  ''' <summary>A new empty folder under the system's temporary folder.</summary>
+  Function NewFolder(ByVal sName As String) As String
+    Dim sFolder As String = Path.Combine(Path.GetTempPath(), "cddb-tests", sName)
+    If Directory.Exists(sFolder) Then Directory.Delete(sFolder, True)
+    Directory.CreateDirectory(sFolder)
+    Return sFolder
+  End Function
+
+  ''' <summary>
+  ''' The reading thread steps the main window's progress bar through Invoke, which needs the
+  ''' window's handle; the main window need not be shown for it.
+  ''' </summary>
+  Sub ClearTree()
+    Dim hHandle As IntPtr = OBJfrmMain.prgMain.Handle
+    OBJfrmMain.treeMain.Nodes.Clear()
+  End Sub
+
+  ''' <summary>Lets the program's threads and timers run until the reading thread is done.</summary>
+  Sub WaitForThread()
+    Do While (T1 IsNot Nothing AndAlso T1.IsAlive) OrElse bT1StateIsON OrElse OBJfrmMain.tmrMarshal.Enabled
+      Application.DoEvents()
+      Threading.Thread.Sleep(10)
+    Loop
+  End Sub
 End Module
