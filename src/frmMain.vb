@@ -39,6 +39,10 @@ Public Class frmMain
         If sFolderPath = "" Then
             sFolderPath = sDBFileName
         End If
+        ' The folder holds one file per CD of the tree, so files of removed or renumbered CDs go.
+        For Each sFilename In Directory.GetFiles(sFolderPath, "CD???.xml")
+            File.Delete(sFilename)
+        Next
         'Save all folders as separate xml files
         For Each node In treeMain.Nodes
             ' Root node text must start with "CD" and three digits, as in "CD042 Music". That node
@@ -737,7 +741,7 @@ Public Class frmMain
         sSelectednode = treeMain.SelectedNode.FullPath.Substring(0, 5)
 
     End Sub
-    Private Sub btnCloseSearchResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCloseSearchResults.Click
+    Private Sub btnCloseSearchResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCloseSearchResults.Click, mnuitmHideResults.Click
         panSearchResults.Visible = False
         prgMain.Value = 0
         OBJfrmMain.mnuitmHideResults.Enabled = False

@@ -62,13 +62,13 @@ Public Class frmSettings
                 OBJfile = New FileInfo(fname)
                 ' Duplicates are judged by file name alone; a same-named file is skipped even if
                 ' its content differs.
-                If (File.Exists(Application.StartupPath & "\icons\" & OBJfile.Name) = True) Then
+                If (File.Exists(Application.StartupPath & "\Icons\" & OBJfile.Name) = True) Then
                     MsgLog("Image " & OBJfile.Name & " is laready in icons list!", False)
                     GoTo NextImg
                 End If
                 ' A missing or unreadable file throws here and is logged by the catch, so the
                 ' remaining files are still copied.
-                FileCopy(OBJfile.FullName, Application.StartupPath & "\icons\" & OBJfile.Name)
+                FileCopy(OBJfile.FullName, Application.StartupPath & "\Icons\" & OBJfile.Name)
                 ' Refreshing after each copy keeps earlier icons listed if a later file fails.
                 RefreshIconsLists()
             Catch ex As Exception

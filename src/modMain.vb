@@ -233,6 +233,11 @@ Module modMain
     Dim itmItem As ListViewItem
     Dim dirInfo As DirectoryInfo
     Dim fileInfo As FileInfo
+    ' Called again after each added icon: the lists are rebuilt, not appended to.
+    OBJfrmMain.imglstTree.Images.Clear()
+    OBJfrmNewCollection.lstIcons.Items.Clear()
+    OBJfrmReadCD.lstIcons.Items.Clear()
+    OBJfrmSettings.lstIcons.Items.Clear()
     If Directory.Exists(Application.StartupPath & "\Icons") Then
       dirInfo = New DirectoryInfo(Application.StartupPath & "\Icons")
       For Each fileInfo In dirInfo.GetFiles
@@ -380,7 +385,8 @@ Module modMain
     End If
     OBJfrmMain.prgMain.Value = OBJfrmMain.prgMain.Maximum
     If OBJfrmMain.lstSearchResults.Items.Count > 0 Then
-      OBJfrmMain.panSearchResults.Visible = True
+      ' Shown through Invoke: the list and its header are made on the form's thread, not on T1.
+      OBJfrmMain.Invoke(Sub() OBJfrmMain.panSearchResults.Visible = True)
       OBJfrmMain.panSearchResults.BringToFront()
       OBJfrmMain.stpanSearchResultCount.Text = OBJfrmMain.lstSearchResults.Items.Count
       MsgLog("Found " & OBJfrmMain.lstSearchResults.Items.Count & " matching items!")
