@@ -21,6 +21,16 @@ Public Class frmPrintCover
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        ' Mono's preview dialog has a tool bar whose print button prints nothing, and it leaves PD
+        ' with its preview controller: the button is joined to PD here. The preview dialog of .NET
+        ' has a tool strip, which prints by itself.
+        For Each tbPreview As ToolBar In PPD.Controls.OfType(Of ToolBar)()
+            AddHandler tbPreview.ButtonClick, Sub(s, e)
+                                                  If tbPreview.Buttons.IndexOf(e.Button) <> 0 Then Exit Sub
+                                                  PD.PrintController = New Printing.StandardPrintController
+                                                  PD.Print()
+                                              End Sub
+        Next
 
     End Sub
 
@@ -173,7 +183,7 @@ Public Class frmPrintCover
         Call RefreshCover()
     End Sub
 
-    Private Sub lstFolders_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub lstFolders_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstFolders.KeyDown
         If e.KeyCode = Keys.Delete Then
             lstFolders.Items.Remove(lstFolders.SelectedItem)
             Call RefreshCover()
