@@ -353,6 +353,7 @@ Module modMain
     If sDBFileName = "" Then Exit Sub
 
     DirInfo = New DirectoryInfo(sDBFileName)
+    OBJfrmMain.lstSearchResults.Items.Clear()
     If OBJfrmSearch.rbtnSearchSelectedNode.Checked Then
       FileInfo = New FileInfo(sDBFileName & "\" & sSelectednode & ".xml")
       ' Resolver is Nothing so external DTDs and entities are not fetched while loading.
@@ -365,7 +366,6 @@ Module modMain
       ' its maximum.
       OBJfrmMain.prgMain.Maximum = DirInfo.GetFiles().GetLength(0)
       OBJfrmMain.prgMain.Value = 0
-      OBJfrmMain.lstSearchResults.Items.Clear()
       For Each FileInfo In DirInfo.GetFiles
         If FileInfo.Extension = ".xml" Then
           Try

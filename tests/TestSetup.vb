@@ -27,11 +27,14 @@ Friend Module TestSetup
   End Function
 
   ''' <summary>
-  ''' The reading thread steps the main window's progress bar through Invoke, which needs the
-  ''' window's handle; the main window need not be shown for it.
+  ''' Empties the tree, with the icons loaded as at start. The reading thread steps the main
+  ''' window's progress bar through Invoke, which needs the window's handle; the main window need
+  ''' not be shown for it.
   ''' </summary>
   Sub ClearTree()
-    Dim hHandle As IntPtr = OBJfrmMain.prgMain.Handle
+    Dim hHandle As IntPtr = OBJfrmMain.Handle
+    CopyIcons()
+    RefreshIconsLists()
     OBJfrmMain.treeMain.Nodes.Clear()
   End Sub
 
