@@ -1,6 +1,7 @@
 ''' <summary>
-''' Answers the next modal dialog the program opens (a message box or an input box): types
-''' sText into its text box when one is given, then clicks the button whose text is sButton.
+''' Answers the next modal dialog the program opens (a message box, an input box or a file dialog):
+''' types sText into its text or file name box when one is given, then clicks the button whose
+''' text is sButton.
 ''' LastCaption keeps the title of the dialog answered.
 ''' </summary>
 Friend Module Dialogs
@@ -8,7 +9,7 @@ Friend Module Dialogs
 
   Sub AnswerNext(ByVal sButton As String, Optional ByVal sText As String = Nothing)
     LastCaption = Nothing
-    Dim tmr As New Timer With {.Interval = 50}
+    Dim tmr As New Timer With {.Interval = 500}
     AddHandler tmr.Tick, Sub()
                            For Each frm As Form In Application.OpenForms
                              If Not frm.Modal Then Continue For
@@ -17,7 +18,7 @@ Friend Module Dialogs
                              If btn Is Nothing Then Continue For
                              tmr.Dispose()
                              LastCaption = frm.Text
-                             If sText IsNot Nothing Then lstControls.OfType(Of TextBox).First().Text = sText
+                             If sText IsNot Nothing Then lstControls.First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = sText
                              btn.PerformClick()
                              Exit Sub
                            Next
