@@ -181,16 +181,18 @@ Public Class CatalogueTests
     OBJfrmMain.SaveDBFolder(sDB)
     OBJfrmMain.mnuitmOpenRecent.MenuItems.Clear()
     OBJfrmMain.OpenDBFolder(sDB)
+    Dim sPictures As String = NewFolder("pictures")
     For Each sIcon As String In {"red.png", "blue.png"}
       Using bmp As New Bitmap(16, 16)
-        bmp.Save(StartupFile("Icons/" & sIcon))
+        bmp.Save(Path.Combine(sPictures, sIcon))
       End Using
-      RefreshIconsLists()
     Next
-    Assert.Equal(6, OBJfrmSettings.lstIcons.Items.Count)
-    Assert.Equal(6, OBJfrmReadCD.lstIcons.Items.Count)
     OBJfrmMain.mnuitmSettings.PerformClick()
     With OBJfrmSettings
+      AnswerNext("Open", """" & Path.Combine(sPictures, "red.png") & """ """ & Path.Combine(sPictures, "blue.png") & """")
+      .btnAddIcon.PerformClick()
+      Assert.Equal(6, .lstIcons.Items.Count)
+      Assert.Equal(6, OBJfrmReadCD.lstIcons.Items.Count)
       .txtAutoLoadDBPath.Text = sDB
       .chkTreeviewEdit.Checked = True
       .btnAplly.PerformClick()
