@@ -138,6 +138,29 @@ Public Class CoverTests
   End Sub
 
   <Fact>
+  Public Sub FolderListMenuAddsRenamesInsertsRemovesAndClears()
+    OpenCover()
+    With OBJfrmPrintCover
+      AnswerNext("OK", "Added")
+      .conmnuitmFolderAdd.PerformClick()
+      .lstFolders.SelectedIndex = 0
+      AnswerNext("OK", "First")
+      .conmnuitmFolderRename.PerformClick()
+      .conmnuitmFoldersInsertBlank.PerformClick()
+      Assert.Equal({"", "First", "Two", "Three", "Added"}, .lstFolders.Items.Cast(Of String).ToArray())
+      .lstFolders.SelectedIndex = 2
+      .conmnuitmFolderRemove.PerformClick()
+      Assert.Equal({"", "First", "Three", "Added"}, .lstFolders.Items.Cast(Of String).ToArray())
+      AnswerNext("No")
+      .conmnuitmFolderClear.PerformClick()
+      Assert.Equal(4, .lstFolders.Items.Count)
+      AnswerNext("Yes")
+      .conmnuitmFolderClear.PerformClick()
+      Assert.Equal(0, .lstFolders.Items.Count)
+    End With
+  End Sub
+
+  <Fact>
   Public Sub AboutLinkHandsTheHomepageToExplorer()
     Dim sLog As String = Path.Combine(NewFolder("explorer"), "explorer.log")
     Environment.SetEnvironmentVariable("CDDB_EXPLORER_LOG", sLog)
