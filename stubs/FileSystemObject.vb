@@ -48,15 +48,22 @@ Namespace Scripting
       End Get
     End Property
 
-    ''' <summary>A stand-in CD holds its files and has no free space, as a pressed disc.</summary>
+    Private m_FolderSize As Long = -1
+
+    ''' <summary>
+    ''' A stand-in CD holds its files and has no free space, as a pressed disc. Its folder is walked
+    ''' once, though DriveExtraInfo reads the size several times.
+    ''' </summary>
     Public ReadOnly Property TotalSize As Long
       Get
         If m_Info IsNot Nothing Then Return m_Info.TotalSize
-        Dim lTotal As Long = 0
-        For Each oFile As FileInfo In New DirectoryInfo(Path).GetFiles("*", SearchOption.AllDirectories)
-          lTotal += oFile.Length
-        Next
-        Return lTotal
+        If m_FolderSize < 0 Then
+          m_FolderSize = 0
+          For Each oFile As FileInfo In New DirectoryInfo(Path).GetFiles("*", SearchOption.AllDirectories)
+            m_FolderSize += oFile.Length
+          Next
+        End If
+        Return m_FolderSize
       End Get
     End Property
 
