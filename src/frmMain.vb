@@ -540,7 +540,7 @@ Public Class frmMain
             If MsgBox("Current DB wasn't saved yet, continue ?", MsgBoxStyle.YesNo, "Save DB") = MsgBoxResult.No Then
                 Exit Sub
             Else
-                SaveDBFolder()
+                Call mnuitmFileSave_Click(sender, e)
             End If
         End If
         Dim FBrowser As New FolderBrowserDialog

@@ -51,6 +51,20 @@ Public Class CatalogueTests
     OBJfrmMain.treeMain.Nodes.Clear()
     OBJfrmMain.mnuitmOpenRecent.MenuItems(0).PerformClick()
     Assert.Equal(2, OBJfrmMain.treeMain.Nodes.Count)
+
+    ' File > Open on read CDs that have no folder yet: Yes saves them through Save As, then opens.
+    MakeTree()
+    sDBFileName = "NewDB"
+    bNeedSave = True
+    Dim sNewDB As String = NewFolder("newdb")
+    AnswerNext("Yes")
+    AnswerNext("OK", sNewDB)
+    AnswerNext("OK", sDB)
+    OBJfrmMain.mnuitmFileOpen.PerformClick()
+    Assert.Equal(3, Directory.GetFiles(sNewDB, "CD???.xml").Length)
+    Assert.False(bNeedSave)
+    Assert.Equal({"CD007 Seven", "CD123 Many"}, Texts())
+    Assert.Equal("CDDB - " & sDB, OBJfrmMain.Text)
   End Sub
 
   <Fact>

@@ -18,9 +18,9 @@ Friend Module TestSetup
     Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", sName)
   End Function
 
-  ''' <summary>A new empty folder under the system's temporary folder.</summary>
+  ''' <summary>A new empty folder under the user's home folder, where Mono's folder dialog reaches.</summary>
   Function NewFolder(ByVal sName As String) As String
-    Dim sFolder As String = Path.Combine(Path.GetTempPath(), "cddb-tests", sName)
+    Dim sFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "cddb-tests", sName)
     If Directory.Exists(sFolder) Then Directory.Delete(sFolder, True)
     Directory.CreateDirectory(sFolder)
     Return sFolder
