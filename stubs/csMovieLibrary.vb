@@ -1,5 +1,6 @@
 ' Stand-in for csMovieLibraryPro (not to be had here): opens a video file and tells its size as
-' "0 0 width height". TagLibSharp reads AVI and MPEG files, MetadataExtractor QuickTime .mov.
+' "0 0 width height". TagLibSharp reads AVI and MPEG files, MetadataExtractor QuickTime .mov; an
+' MPEG video without sound is read from its sequence header.
 Imports System.Linq
 Imports MetadataExtractor
 
@@ -21,6 +22,25 @@ Namespace csMovieLibraryPro
       Catch ex As Exception
       End Try
       If m_Width > 0 Then Exit Sub
+      If filename.EndsWith(".mpg", StringComparison.OrdinalIgnoreCase) Then
+        ' TagLibSharp finds no size in an MPEG stream without sound: the video's sequence header
+        ' (00 00 01 B3) holds 12 bits of width, then 12 bits of height.
+        Using oStream As New System.IO.BufferedStream(System.IO.File.OpenRead(filename))
+          Dim iCode As Integer = 0
+          Dim iByte As Integer = oStream.ReadByte()
+          Do While iByte >= 0
+            iCode = (iCode << 8) Or iByte
+            If iCode = &H1B3 Then
+              Dim bSize(2) As Byte
+              oStream.Read(bSize, 0, 3)
+              m_Width = (CInt(bSize(0)) << 4) Or (bSize(1) >> 4)
+              m_Height = ((bSize(1) And &HF) << 8) Or bSize(2)
+              Exit Sub
+            End If
+            iByte = oStream.ReadByte()
+          Loop
+        End Using
+      End If
       For Each oDirectory As Directory In ImageMetadataReader.ReadMetadata(filename)
         Dim oWidth = oDirectory.Tags.FirstOrDefault(Function(t) t.Name = "Width")
         Dim oHeight = oDirectory.Tags.FirstOrDefault(Function(t) t.Name = "Height")

@@ -1,7 +1,7 @@
 Public Class ReadCDTests
   ''' <summary>
   ''' A stand-in CD: two tagged songs in "Album One", one in "Album Two", an empty folder, a text
-  ''' file and the three videos.
+  ''' file and the four videos (silent.mpg has no sound).
   ''' </summary>
   Private Function MakeCD() As String
     Dim sCD As String = NewFolder("Disc")
@@ -12,7 +12,7 @@ Public Class ReadCDTests
     File.Copy(DataFile("song.mp3"), Path.Combine(sCD, "Album One", "02 Song.mp3"))
     File.Copy(DataFile("song.mp3"), Path.Combine(sCD, "Album Two", "03 Song.mp3"))
     File.WriteAllText(Path.Combine(sCD, "readme.txt"), "notes")
-    For Each sVideo As String In {"clip.avi", "clip.mov", "clip.mpg"}
+    For Each sVideo As String In {"clip.avi", "clip.mov", "clip.mpg", "silent.mpg"}
       File.Copy(DataFile(sVideo), Path.Combine(sCD, "Videos", sVideo))
     Next
     Return sCD
@@ -65,7 +65,7 @@ Public Class ReadCDTests
   Public Sub ExtraInfoComesFromTheFiles()
     Dim nodCD As TreeNode = ReadCD("|%A|%M|%Y|%D|%G|%N|%S|%R", "MP3", "AVI", "MOV", "MPG")
     Assert.Equal("03 Song.mp3|The Testers|Small Album|2004|0:35|Rock|7|" & CStr(35344 / 1000) & "Kb|%R", Child(Child(nodCD, "Album Two"), "03").Text)
-    Assert.Equal({"clip.avi|%A|%M|%Y|%D|%G|%N||96x64", "clip.mov|%A|%M|%Y|%D|%G|%N||96x64", "clip.mpg|%A|%M|%Y|%D|%G|%N||96x64"},
+    Assert.Equal({"clip.avi|%A|%M|%Y|%D|%G|%N||96x64", "clip.mov|%A|%M|%Y|%D|%G|%N||96x64", "clip.mpg|%A|%M|%Y|%D|%G|%N||96x64", "silent.mpg|%A|%M|%Y|%D|%G|%N||112x80"},
                  Texts(Child(nodCD, "Videos")).Select(Function(s) System.Text.RegularExpressions.Regex.Replace(s, "\|[^|]*Kb", "|")).ToArray())
   End Sub
   <Fact>
@@ -75,7 +75,7 @@ Public Class ReadCDTests
     Try
       Dim nodCD As TreeNode = ReadCD("")
       Assert.Equal({"Album One", "Album Two", "Empty", "readme.txt", "Videos"}, Texts(nodCD))
-      Assert.Equal(3, Child(nodCD, "Videos").Nodes.Count)
+      Assert.Equal(4, Child(nodCD, "Videos").Nodes.Count)
     Finally
       OBJfrmReadCD.chkRemoveEmptyFolder.Checked = True
       OBJfrmReadCD.chkFolderTime.Checked = True
