@@ -7,12 +7,13 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Public Class TreeViewDataAccess
 
     Public Shared Function LoadTreeViewData(ByVal treeView As TreeView, ByVal path As String) As Boolean
+        Dim stream As FileStream = Nothing
         Try
             '+ Setup the serializer for the type we want to read in
             Dim serializer As New XmlSerializer(GetType(TreeViewData))
 
             '+ Setup the filestream and xmltextreader to read the XML in
-            Dim stream As FileStream = New FileStream(path, FileMode.Open)
+            stream = New FileStream(path, FileMode.Open)
             Dim reader As New XmlTextReader(stream)
             ' Stops the reader from resolving external resources, such as a DTD, that the file
             ' names.
@@ -41,12 +42,17 @@ Public Class TreeViewDataAccess
             Return (True)
         Catch e As Exception
             ' Every failure, from a missing file to malformed XML, comes back as False with no
-            ' detail.
+            ' detail, and the file is closed.
+            If stream IsNot Nothing Then stream.Close()
             Return (False)
         End Try
     End Function
 
+    ''' <summary>
+    ''' A failure closes the file and is handed on to the caller, which reports it.
+    ''' </summary>
     Public Shared Sub SaveTreeViewData(ByVal treeView As TreeView, ByVal path As String)
+        Dim stream As FileStream = Nothing
         Try
             '+ Setup the serializer for the type we want to save out
             Dim serializer As New XmlSerializer(GetType(TreeViewData))
@@ -58,7 +64,7 @@ Public Class TreeViewDataAccess
             End If
 
             ' Setup the filestream and xmltextwriter to write the XML out
-            Dim stream As New FileStream(path, FileMode.OpenOrCreate)
+            stream = New FileStream(path, FileMode.OpenOrCreate)
             Dim writer As New XmlTextWriter(stream, Nothing)
 
             ' Setup the datastructure we will need to write out
@@ -69,6 +75,8 @@ Public Class TreeViewDataAccess
             writer.Close()
             stream.Close()
         Catch e As Exception
+            If stream IsNot Nothing Then stream.Close()
+            Throw
         End Try
     End Sub
 
@@ -134,9 +142,10 @@ Public Class TreeViewDataAccess
             Expanded = node.IsExpanded
             '+ Tag still must be serializable
             If Not node.Tag Is Nothing Then
-                ' A Tag whose type is not serializable is dropped, so that node reloads with Tag
-                ' Nothing.
-                If node.Tag.GetType.IsSerializable Then
+                ' Only a Tag of a simple type (type codes after DBNull, Boolean to String) can be
+                ' written by the XML serializer. Any other is dropped, so that node reloads with
+                ' Tag Nothing.
+                If Type.GetTypeCode(node.Tag.GetType) > TypeCode.DBNull Then
                     Tag = node.Tag
                 End If
             End If

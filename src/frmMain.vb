@@ -15,7 +15,7 @@ Public Class frmMain
 
     ''' <summary>
     ''' Compares the text of one column, so the CD# column sorts as text. The zero padding keeps
-    ''' that in number order.
+    ''' that in number order. The list's Sorting gives the direction, as each column click turns it.
     ''' </summary>
     Public Class ListViewItemComparer
         Implements IComparer
@@ -27,7 +27,9 @@ Public Class frmMain
             col = column
         End Sub
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
-            Return [String].Compare(CType(x, ListViewItem).SubItems(col).Text, CType(y, ListViewItem).SubItems(col).Text)
+            Dim iResult As Integer = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, CType(y, ListViewItem).SubItems(col).Text)
+            If CType(x, ListViewItem).ListView.Sorting = SortOrder.Descending Then iResult = -iResult
+            Return iResult
         End Function
     End Class 'ListViewItemComparer
 
@@ -108,7 +110,7 @@ Public Class frmMain
                 .Value += 1
             End With
         Next
-        If prgMain.Value = 0 Then
+        If treeMain.Nodes.Count = 0 Then
             MsgLog("Folder " & DrInfo.FullName & " contains no valid data files !", False)
             Exit Sub
         End If
@@ -317,10 +319,13 @@ Public Class frmMain
     End Function
 
     Sub ReadSelectedDevices()
-        treeMain.Enabled = False
-        mnuitmItem.Enabled = False
-        mnuitmFile.Enabled = False
-        mnuitmSearch.Enabled = False
+        ' Runs on T1: the window's controls are changed on the form's thread, through Invoke.
+        Me.Invoke(Sub()
+                      treeMain.Enabled = False
+                      mnuitmItem.Enabled = False
+                      mnuitmFile.Enabled = False
+                      mnuitmSearch.Enabled = False
+                  End Sub)
 
         Dim sTmpName As String
         If OBJfrmReadCD.numCDIndex.Value < 10 Then
@@ -343,12 +348,12 @@ Public Class frmMain
             For Each sTmp In MySettings.Devices
                 ' The range restarts for each device, so the check below looks only at this
                 ' device's count.
-                prgMain.Value = 0
-                prgMain.Maximum = 0
+                prgMain.Invoke(Sub() prgMain.Value = 0)
+                prgMain.Invoke(Sub() prgMain.Maximum = 0)
 
                 MsgLog("Reading devices - Counting " & sTmp & " items...", False)
                 CountItems(sTmp)
-                If prgMain.Maximum = 1 Then
+                If prgMain.Maximum = 0 Then
                     MsgLog("No matching files found in device " & sTmp & "!", True)
                     bT1StateIsON = False
                     T1.Abort()
@@ -401,49 +406,55 @@ Public Class frmMain
                     Next
                 End If
                 If bFileShouldRead Then
-                    If OBJfrmReadCD.chkExtraInfo.Checked Then
-                        'Start from the extra info template for every file
-                        sDefaultExtraInfoString = OBJfrmReadCD.txtExtraInfoString.Text
-                        'Insert the file size info into extra info
-                        sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%S", CStr(DrTmp.Length / 1000) & "Kb")
-                        If LCase(DrTmp.Extension) = ".mp3" Then
-                            m_UltraID3.Read(DrTmp.FullName)
+                    ' A file whose details cannot be read is still listed, with no extra info.
+                    Try
+                        If OBJfrmReadCD.chkExtraInfo.Checked Then
+                            'Start from the extra info template for every file
+                            sDefaultExtraInfoString = OBJfrmReadCD.txtExtraInfoString.Text
+                            'Insert the file size info into extra info
+                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%S", CStr(DrTmp.Length / 1000) & "Kb")
+                            If LCase(DrTmp.Extension) = ".mp3" Then
+                                m_UltraID3.Read(DrTmp.FullName)
 
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%A", m_UltraID3.Artist)
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%M", m_UltraID3.Album)
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%Y", m_UltraID3.Year)
-                            'Modifications on duration to match the players strange info
-                            If m_UltraID3.Duration.Seconds < 10 Then
-                                ' Hours are folded into minutes and seconds are padded to two
-                                ' digits, for example 1 h 3 min 5 s gives "63:05".
-                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%D", CStr(m_UltraID3.Duration.Minutes + m_UltraID3.Duration.Hours * 60) & ":0" & CStr(m_UltraID3.Duration.Seconds))
-                            Else
-                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%D", CStr(m_UltraID3.Duration.Minutes + m_UltraID3.Duration.Hours * 60) & ":" & CStr(m_UltraID3.Duration.Seconds))
+                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%A", m_UltraID3.Artist)
+                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%M", m_UltraID3.Album)
+                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%Y", m_UltraID3.Year)
+                                'Modifications on duration to match the players strange info
+                                If m_UltraID3.Duration.Seconds < 10 Then
+                                    ' Hours are folded into minutes and seconds are padded to two
+                                    ' digits, for example 1 h 3 min 5 s gives "63:05".
+                                    sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%D", CStr(m_UltraID3.Duration.Minutes + m_UltraID3.Duration.Hours * 60) & ":0" & CStr(m_UltraID3.Duration.Seconds))
+                                Else
+                                    sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%D", CStr(m_UltraID3.Duration.Minutes + m_UltraID3.Duration.Hours * 60) & ":" & CStr(m_UltraID3.Duration.Seconds))
+                                End If
+                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%G", m_UltraID3.Genre)
+                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%N", m_UltraID3.TrackNum)
+
+                                dblDurationMin += m_UltraID3.Duration.Minutes
+                                dblDurationSec += m_UltraID3.Duration.Seconds
+                                ' Each track adds fewer than 60 seconds to a total already below 60,
+                                ' so one carry is always enough.
+                                If dblDurationSec >= 60 Then
+                                    dblDurationSec = dblDurationSec - 60
+                                    dblDurationMin += 1
+                                End If
                             End If
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%G", m_UltraID3.Genre)
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%N", m_UltraID3.TrackNum)
 
-                            dblDurationMin += m_UltraID3.Duration.Minutes
-                            dblDurationSec += m_UltraID3.Duration.Seconds
-                            ' Each track adds fewer than 60 seconds to a total already below 60,
-                            ' so one carry is always enough.
-                            If dblDurationSec >= 60 Then
-                                dblDurationSec = dblDurationSec - 60
-                                dblDurationMin += 1
+                            If LCase(DrTmp.Extension) = ".avi" Or LCase(DrTmp.Extension) = ".mov" Or LCase(DrTmp.Extension) = ".mpg" Then
+                                Dim cs As New csMovieLibraryPro.csMovieLibrary()
+                                cs.filename = DrTmp.FullName
+                                cs.openMovie()
+                                Dim sSize As String = cs.getDefaultSizeLocation.Replace("0 0 ", "")
+                                sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%R", sSize.Replace(" ", "x"))
                             End If
+                        Else
+                            'Empty the extra info text
+                            sDefaultExtraInfoString = ""
                         End If
-
-                        If LCase(DrTmp.Extension) = ".avi" Or LCase(DrTmp.Extension) = ".mov" Or LCase(DrTmp.Extension) = ".mpg" Then
-                            Dim cs As New csMovieLibraryPro.csMovieLibrary()
-                            cs.filename = DrTmp.FullName
-                            cs.openMovie()
-                            Dim sSize As String = cs.getDefaultSizeLocation.Replace("0 0 ", "")
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%R", sSize.Replace(" ", "x"))
-                        End If
-                    Else
-                        'Empty the extra info text
+                    Catch ex As Exception
+                        MsgLog(DrTmp.FullName & " - " & ex.Message, False)
                         sDefaultExtraInfoString = ""
-                    End If
+                    End Try
                     ' The extra info follows the file name with no separator, so the template must
                     ' supply its own spacing.
                     nodTmpNode = New TreeNode(DrTmp.Name & sDefaultExtraInfoString)
@@ -482,7 +493,7 @@ Public Class frmMain
                 End If
             End If
         Catch ex As Exception
-            'Ignore error
+            MsgLog(sFolder & " - " & ex.Message, False)
         End Try
     End Sub
     Private Sub conmnuTree_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuitmItem.Popup, conmnuTree.Popup
@@ -562,10 +573,10 @@ Public Class frmMain
         End If
         Try
             SaveDBFolder()
+            bNeedSave = False
         Catch Ex As Exception
             MsgLog("Uable to save file ! - " & Ex.Message, True)
         End Try
-        bNeedSave = False
     End Sub
     ''' <summary>
     ''' Also reached from frmMain_Closing with Nothing arguments. Settings are written before End,
@@ -637,7 +648,8 @@ Public Class frmMain
         Try
             If bT1StateIsON = False Then
                 'Add data handle current thread status to the treeview
-                If prgMain.Maximum > 1 Then
+                ' Added when any device gave it files, though a later device held none.
+                If nodNewNode.GetNodeCount(True) > 0 Then
                     treeMain.Nodes.Add(nodNewNode)
                     stpanItemsCount.Text = CStr(treeMain.GetNodeCount(True))
                     stpanCDsCount.Text = CStr(treeMain.GetNodeCount(False))
@@ -795,6 +807,8 @@ Public Class frmMain
     End Sub
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Call mnuitmFileExit_Click(Nothing, Nothing)
+        ' Exit ends the program, so it returns only when Cancel was chosen at the save prompt.
+        e.Cancel = True
     End Sub
     Private Sub frmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps the Hide button 16 px above the panel bottom. The list fills the rest, with 48 px
@@ -813,10 +827,10 @@ Public Class frmMain
         End If
         Try
             SaveDBFolder(FBrowser.SelectedPath)
+            bNeedSave = False
         Catch Ex As Exception
             MsgLog("Uable to save file ! - " & Ex.Message, True)
         End Try
-        bNeedSave = False
     End Sub
     Private Sub conmnuitmPrintCover_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conmnuitmPrintCover.Click
         iSelectedNode = treeMain.SelectedNode.Index

@@ -67,7 +67,9 @@ Public Class frmPrintCover
             ' Any text that doesn't name an existing file, such as the default "None", leaves the
             ' background white.
             If File.Exists(txtBackgroundImage.Text) Then
-                grPicture.DrawImage(Image.FromFile(txtBackgroundImage.Text), Convert.ToSingle(numPicBackX.Value), Convert.ToSingle(numPicBackY.Value), Convert.ToSingle(numPicBackWidth.Value), Convert.ToSingle(numPicBackHeight.Value))
+                Using imgBack As Image = Image.FromFile(txtBackgroundImage.Text)
+                    grPicture.DrawImage(imgBack, Convert.ToSingle(numPicBackX.Value), Convert.ToSingle(numPicBackY.Value), Convert.ToSingle(numPicBackWidth.Value), Convert.ToSingle(numPicBackHeight.Value))
+                End Using
             End If
             Dim brush As New SolidBrush(colorTitle)
             grPicture.DrawString(txtCDTitle.Text, fntTitle, brush, Convert.ToSingle(numTitleX.Value), Convert.ToSingle(numTitleY.Value))
@@ -105,6 +107,12 @@ Public Class frmPrintCover
             ' both are released before the bitmap is assigned.
             grPicture.ReleaseHdc(dc2)
             g.ReleaseHdc(dc1)
+            ' The drawing objects and the previous cover are let go at each refresh.
+            g.Dispose()
+            grPicture.Dispose()
+            brush.Dispose()
+            brushFolder.Dispose()
+            If Me.picCDCover.Image IsNot Nothing Then Me.picCDCover.Image.Dispose()
             Me.picCDCover.Image = MyBitmap
         End With
     End Sub
@@ -141,8 +149,10 @@ Public Class frmPrintCover
         ' the assignment throw.
         If LCase(rinfo.Extension) = ".jpg" Or LCase(rinfo.Extension) = ".bmp" Or LCase(rinfo.Extension) = ".gif" Or LCase(rinfo.Extension) = ".png" Then
             txtBackgroundImage.Text = objOFD.FileName
-            numPicBackWidth.Value = Image.FromFile(objOFD.FileName).Width
-            numPicBackHeight.Value = Image.FromFile(objOFD.FileName).Height
+            Using imgBack As Image = Image.FromFile(objOFD.FileName)
+                numPicBackWidth.Value = imgBack.Width
+                numPicBackHeight.Value = imgBack.Height
+            End Using
             Call RefreshCover()
         End If
     End Sub
@@ -253,13 +263,13 @@ Public Class frmPrintCover
         Dim sFilename As String = InputBox("Select a CDDB cover template file name", "Save Cover Template", "NewTemplate")
         Dim sFilename2ShowInCombo As String = sFilename
         ' Templates live in Covers under the startup folder with a ".cct" extension. The combo
-        ' shows the name as typed.
+        ' shows the name as typed; an empty name, as Cancel gives, saves nothing.
         If Not sFilename.EndsWith(".cct") Then sFilename &= ".cct"
         sFilename = Application.StartupPath & "\Covers\" & sFilename
         If File.Exists(sFilename) Then
             If MsgBox("File " & sFilename & " exists, overwite it ?", MsgBoxStyle.YesNo, "File Exists") = MsgBoxResult.No Then Exit Sub
         End If
-        If sFilename <> "" Then
+        If sFilename2ShowInCombo <> "" Then
             Call SaveCoverTemplate(sFilename)
             Call RefreshCoversTempFiles()
             cmdCoverTemplate.Text = sFilename2ShowInCombo
@@ -374,14 +384,15 @@ Public Class frmPrintCover
     ''' <summary>
     ''' Exchanges the dragged item with the one under the pointer instead of inserting it. Dropping
     ''' item 0 on item 3 swaps those two and leaves 1 and 2 in place. The dragged text comes from
-    ''' the label. A drop that lands on no item leaves the list unchanged.
+    ''' the label. A drop that lands on no item, or a press that started on none, leaves the list
+    ''' unchanged.
     ''' </summary>
     Private Sub lstFolders_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstFolders.MouseUp
         If e.Button = MouseButtons.Left Then
             bMouseButton = False
             lblItemMovableLabel.Visible = False
             Dim iSwapIndex As String
-            If lstFolders.IndexFromPoint(New Point(e.X, e.Y)) <> -1 Then
+            If lstFolders.IndexFromPoint(New Point(e.X, e.Y)) <> -1 And iItemIndex <> -1 Then
                 iSwapIndex = lstFolders.Items(lstFolders.IndexFromPoint(New Point(e.X, e.Y)))
                 lstFolders.Items(lstFolders.IndexFromPoint(New Point(e.X, e.Y))) = lblItemMovableLabel.Text
                 lstFolders.Items(iItemIndex) = iSwapIndex

@@ -21,6 +21,7 @@ Module modDriveInfo
       ' still handled.
       On Error Resume Next
       oitmDrive = New ListViewItem
+      sFreeSpace = ""
       If GetDriveType(oDrive.Path) = 5 Then
         oitmDrive.Text = oDrive.DriveLetter
         oitmDrive.Tag = oDrive.Path
@@ -28,17 +29,17 @@ Module modDriveInfo
           sFreeSpace = "[" & oDrive.VolumeName.ToString & "]"
         Else : sFreeSpace = ""
         End If
-        ' Shows only the first three characters of the formatted byte count, so 700000000 bytes
-        ' displays as "700 MB".
+        ' Sizes from a billion bytes up show in GB with one decimal, smaller ones in whole MB, so
+        ' 700000000 bytes displays as "700 MB" and 4700000000 as "4.7 GB".
         If oDrive.TotalSize >= 1000000000 Then
-          sFreeSpace += " " & Left(FormatNumber(oDrive.TotalSize, 0), 3) & " GB"
+          sFreeSpace += " " & FormatNumber(oDrive.TotalSize / 1000000000, 1) & " GB"
         Else
-          sFreeSpace += " " & Left(FormatNumber(oDrive.TotalSize, 0), 3) & " MB"
+          sFreeSpace += " " & FormatNumber(oDrive.TotalSize / 1000000, 0) & " MB"
         End If
         If oDrive.FreeSpace >= 1000000000 Then
-          sFreeSpace += "/" & Left(FormatNumber(oDrive.FreeSpace, 0), 3) & " GB " & Math.Round((oDrive.FreeSpace / oDrive.TotalSize) * 100, 0) & " %"
+          sFreeSpace += "/" & FormatNumber(oDrive.FreeSpace / 1000000000, 1) & " GB " & Math.Round((oDrive.FreeSpace / oDrive.TotalSize) * 100, 0) & " %"
         Else
-          sFreeSpace += "/" & Left(FormatNumber(oDrive.FreeSpace, 0), 3) & " MB " & Math.Round((oDrive.FreeSpace / oDrive.TotalSize) * 100, 0) & " %"
+          sFreeSpace += "/" & FormatNumber(oDrive.FreeSpace / 1000000, 0) & " MB " & Math.Round((oDrive.FreeSpace / oDrive.TotalSize) * 100, 0) & " %"
         End If
         oitmDrive.SubItems.Add(sFreeSpace)
         modMain.OBJfrmReadCD.lstDrives.Items.Add(oitmDrive)

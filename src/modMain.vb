@@ -76,9 +76,10 @@ Module modMain
   Sub OpenCoverTemplate(ByVal sFilename As String)
     ' Lines must be read in exactly the order SaveCoverTemplate writes them; any failure is logged
     ' with a beep, and values read before it keep their new settings.
+    Dim objReader As StreamReader = Nothing
     Try
 
-      Dim objReader As StreamReader = New StreamReader(sFilename)
+      objReader = New StreamReader(sFilename)
       With OBJfrmPrintCover
         ' Section header lines are skipped, so their text is never checked.
         objReader.ReadLine()    'Title
@@ -89,7 +90,7 @@ Module modMain
         If CType(objReader.ReadLine, Boolean) = True Then
           ' Arguments are evaluated left to right, so the family name is read before the size,
           ' matching the saved order.
-          fntTitle = New Font(objReader.ReadLine, CType(objReader.ReadLine, Single), FontStyle.Bold, GraphicsUnit.Pixel)
+          fntTitle = New Font(objReader.ReadLine, CType(objReader.ReadLine, Single), FontStyle.Bold, GraphicsUnit.Point)
         Else
           fntTitle = New Font(objReader.ReadLine, CType(objReader.ReadLine, Single))
         End If
@@ -103,7 +104,7 @@ Module modMain
         .numFoldersS.Value = CDec(objReader.ReadLine)
 
         If CType(objReader.ReadLine, Boolean) = True Then
-          fntFolder = New Font(objReader.ReadLine, CType(objReader.ReadLine, Single), FontStyle.Bold, GraphicsUnit.Pixel)
+          fntFolder = New Font(objReader.ReadLine, CType(objReader.ReadLine, Single), FontStyle.Bold, GraphicsUnit.Point)
         Else
           fntFolder = New Font(objReader.ReadLine, CType(objReader.ReadLine, Single))
         End If
@@ -125,6 +126,7 @@ Module modMain
       End With
       objReader.Close()
     Catch ex As Exception
+      If objReader IsNot Nothing Then objReader.Close()
       MsgLog("Uable to open cover tamplate from file " & sFilename & "!", True)
     End Try
   End Sub
@@ -221,9 +223,13 @@ Module modMain
     sItems(UBound(sItems)) = nodRoot.Text
     ReDim Preserve sItems(UBound(sItems) + 1)
     For Each ChildNode In nodRoot.Nodes
-      sItems(UBound(sItems)) = ChildNode.Text
-      ReDim Preserve sItems(UBound(sItems) + 1)
-      If ChildNode.GetNodeCount(False) > 0 Then AddNodeToItems(ChildNode)
+      ' A child with children of its own adds its text in the call for it.
+      If ChildNode.GetNodeCount(False) > 0 Then
+        AddNodeToItems(ChildNode)
+      Else
+        sItems(UBound(sItems)) = ChildNode.Text
+        ReDim Preserve sItems(UBound(sItems) + 1)
+      End If
     Next
   End Sub
   '******************************************************************************************************\

@@ -67,6 +67,20 @@ Public Class CatalogueTests
     Assert.Equal("CDDB - " & sDB, OBJfrmMain.Text)
   End Sub
 
+  ''' <summary>File > Save into a folder where a CD's file cannot be written: reported, changes kept.</summary>
+  <Fact>
+  Public Sub AFailedSaveIsReportedAndKeepsTheChanges()
+    MakeTree()
+    Dim sDB As String = NewFolder("unwritable")
+    Directory.CreateDirectory(Path.Combine(sDB, "CD042.xml"))
+    sDBFileName = sDB
+    bNeedSave = True
+    OBJfrmMain.mnuitmFileSave.PerformClick()
+    Assert.Contains("Uable to save file", OBJfrmMain.stpanMessages.Text)
+    Assert.True(bNeedSave)
+    bNeedSave = False
+  End Sub
+
   <Fact>
   Public Sub NewAsksToSaveChanges()
     MakeTree()

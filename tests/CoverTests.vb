@@ -4,6 +4,9 @@ Public Class CoverTests
     ClearTree()
     OBJfrmMain.treeMain.Nodes.Add(New TreeNode("CD001 Cover", {New TreeNode("One", {New TreeNode("Inner")}), New TreeNode("Two"), New TreeNode("Three")}))
     OBJfrmMain.treeMain.SelectedNode = OBJfrmMain.treeMain.Nodes(0)
+    ' Default.cct as the first start writes it, when these tests run before that one.
+    Directory.CreateDirectory(StartupFile("Covers"))
+    If Not File.Exists(StartupFile("Covers/Default.cct")) Then SaveCoverTemplate(StartupFile("Covers/Default.cct"))
     OpenCoverTemplate(StartupFile("Covers/Default.cct"))
     OBJfrmMain.conmnuitmPrintCover.PerformClick()
   End Sub
@@ -29,6 +32,7 @@ Public Class CoverTests
       .numFoldersS.Value = 40
       .RefreshCover()
       Dim bmp As Bitmap = CType(.picCDCover.Image, Bitmap)
+      Dim szCover As Size = bmp.Size
       Assert.True(CountPixels(bmp, Color.Blue, New Rectangle(20, 9, 300, 40)) > 20)
       For iLine As Integer = 0 To 3
         Dim iPixels As Integer = CountPixels(bmp, Color.Lime, New Rectangle(0, 100 + iLine * 40, 300, 40))
@@ -40,7 +44,7 @@ Public Class CoverTests
       AnswerNext("Save", sPng)
       .btnSaveToFile.PerformClick()
       Using bmpSaved As New Bitmap(sPng)
-        Assert.Equal(bmp.Size, bmpSaved.Size)
+        Assert.Equal(szCover, bmpSaved.Size)
         Assert.True(CountPixels(bmpSaved, Color.Blue, New Rectangle(20, 9, 300, 40)) > 20)
       End Using
     End With
@@ -71,12 +75,16 @@ Public Class CoverTests
 
   <Fact>
   Public Sub TemplateIsSavedChosenAddedAndDeleted()
+    File.Delete(StartupFile("Covers/Mine.cct"))
     OpenCover()
     With OBJfrmPrintCover
       .numTitleX.Value = 33
       .numFoldersS.Value = 31
-      fntFolder = New Font(FontFamily.GenericSerif, 12, FontStyle.Bold, GraphicsUnit.Pixel)
+      fntFolder = New Font(FontFamily.GenericSerif, 12, FontStyle.Bold)
       colorFolder = Color.Green
+      AnswerNext("Cancel")
+      .btnSaveCoverTemp.PerformClick()
+      Assert.False(File.Exists(StartupFile("Covers/.cct")))
       AnswerNext("OK", "Mine")
       .btnSaveCoverTemp.PerformClick()
       Assert.True(File.Exists(StartupFile("Covers/Mine.cct")))
@@ -93,7 +101,7 @@ Public Class CoverTests
       Assert.Equal(31D, .numFoldersS.Value)
       Assert.Equal("Green", colorFolder.Name)
       Assert.True(fntFolder.Bold)
-      Assert.Equal(12.0F, fntFolder.Size)
+      Assert.Equal(12.0F, fntFolder.SizeInPoints)
 
       AnswerNext("Yes")
       .btnDeleteCoverTemplate.PerformClick()
@@ -128,6 +136,10 @@ Public Class CoverTests
       .SelectedIndex = 0
       Raise(OBJfrmPrintCover.lstFolders, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, rctFirst.X + 2, rctFirst.Y + 2, 0))
       Raise(OBJfrmPrintCover.lstFolders, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, rctLast.X + 2, rctLast.Y + 2, 0))
+      Assert.Equal({"Four", "Two", "Three", "One"}, .Items.Cast(Of String).ToArray())
+      ' A press below the items starts no drag, so a release over one changes nothing.
+      Raise(OBJfrmPrintCover.lstFolders, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, rctLast.X + 2, rctLast.Bottom + 30, 0))
+      Raise(OBJfrmPrintCover.lstFolders, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, rctFirst.X + 2, rctFirst.Y + 2, 0))
       Assert.Equal({"Four", "Two", "Three", "One"}, .Items.Cast(Of String).ToArray())
 
       .SelectedIndex = 1

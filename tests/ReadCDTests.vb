@@ -1,7 +1,7 @@
 Public Class ReadCDTests
   ''' <summary>
   ''' A stand-in CD: two tagged songs in "Album One", one in "Album Two", an empty folder, a text
-  ''' file and the four videos (silent.mpg has no sound).
+  ''' file, a .mpg that is no video, and the four videos (silent.mpg has no sound).
   ''' </summary>
   Private Function MakeCD() As String
     Dim sCD As String = NewFolder("Disc")
@@ -12,6 +12,7 @@ Public Class ReadCDTests
     File.Copy(DataFile("song.mp3"), Path.Combine(sCD, "Album One", "02 Song.mp3"))
     File.Copy(DataFile("song.mp3"), Path.Combine(sCD, "Album Two", "03 Song.mp3"))
     File.WriteAllText(Path.Combine(sCD, "readme.txt"), "notes")
+    File.WriteAllText(Path.Combine(sCD, "broken.mpg"), "not a video")
     For Each sVideo As String In {"clip.avi", "clip.mov", "clip.mpg", "silent.mpg"}
       File.Copy(DataFile(sVideo), Path.Combine(sCD, "Videos", sVideo))
     Next
@@ -23,12 +24,19 @@ Public Class ReadCDTests
   ''' checked (none: all files), then Read; returns the CD node added.
   ''' </summary>
   Private Function ReadCD(ByVal sTemplate As String, ByVal ParamArray sTypes() As String) As TreeNode
-    Environment.SetEnvironmentVariable("CDDB_CDROM", MakeCD())
+    Return ReadDevices(MakeCD(), sTemplate, sTypes)
+  End Function
+
+  ''' <summary>As ReadCD, with every stand-in drive of the CDDB_CDROM setting sDevices checked.</summary>
+  Private Function ReadDevices(ByVal sDevices As String, ByVal sTemplate As String, ByVal sTypes() As String) As TreeNode
+    Environment.SetEnvironmentVariable("CDDB_CDROM", sDevices)
     ClearTree()
     With OBJfrmReadCD
       .conmnuitmCDDevicesRefresh.PerformClick()
       OBJfrmMain.mnuitmItemAdd.PerformClick()
-      .lstDrives.Items(0).Checked = True
+      For Each itmDrive As ListViewItem In .lstDrives.Items
+        itmDrive.Checked = True
+      Next
       For Each itm As ListViewItem In .lstFileTypes.Items
         itm.Checked = sTypes.Contains(itm.Text)
       Next
@@ -37,7 +45,7 @@ Public Class ReadCDTests
       .btnReadCD.PerformClick()
     End With
     WaitForThread()
-    Return OBJfrmMain.treeMain.Nodes(0)
+    Return OBJfrmMain.treeMain.Nodes.Cast(Of TreeNode).FirstOrDefault()
   End Function
 
   Private Function Child(ByVal nodParent As TreeNode, ByVal sStart As String) As TreeNode
@@ -52,7 +60,7 @@ Public Class ReadCDTests
   Public Sub ReadButtonAddsTheStandInCDAsANode()
     Dim nodCD As TreeNode = ReadCD(" [%D]", "MP3", "AVI")
     Assert.Equal(1, OBJfrmReadCD.lstDrives.Items.Count)
-    Assert.Contains("[Disc]", OBJfrmReadCD.lstDrives.Items(0).SubItems(1).Text)
+    Assert.Equal("[Disc] 0 MB/0 MB 0 %", OBJfrmReadCD.lstDrives.Items(0).SubItems(1).Text)
     Assert.Equal("CD001 Test Disc", nodCD.Text)
     Assert.Equal({"Album One [1:10]", "Album Two", "Videos"}, Texts(nodCD))
     Assert.Equal({"01 Song.mp3 [0:35]", "02 Song.mp3 [0:35]"}, Texts(Child(nodCD, "Album One")))
@@ -65,6 +73,7 @@ Public Class ReadCDTests
   Public Sub ExtraInfoComesFromTheFiles()
     Dim nodCD As TreeNode = ReadCD("|%A|%M|%Y|%D|%G|%N|%S|%R", "MP3", "AVI", "MOV", "MPG")
     Assert.Equal("03 Song.mp3|The Testers|Small Album|2004|0:35|Rock|7|" & CStr(35344 / 1000) & "Kb|%R", Child(Child(nodCD, "Album Two"), "03").Text)
+    Assert.Equal("broken.mpg", Child(nodCD, "broken").Text)
     Assert.Equal({"clip.avi|%A|%M|%Y|%D|%G|%N||96x64", "clip.mov|%A|%M|%Y|%D|%G|%N||96x64", "clip.mpg|%A|%M|%Y|%D|%G|%N||96x64", "silent.mpg|%A|%M|%Y|%D|%G|%N||112x80"},
                  Texts(Child(nodCD, "Videos")).Select(Function(s) System.Text.RegularExpressions.Regex.Replace(s, "\|[^|]*Kb", "|")).ToArray())
   End Sub
@@ -74,12 +83,27 @@ Public Class ReadCDTests
     OBJfrmReadCD.chkFolderTime.Checked = False
     Try
       Dim nodCD As TreeNode = ReadCD("")
-      Assert.Equal({"Album One", "Album Two", "Empty", "readme.txt", "Videos"}, Texts(nodCD))
+      Assert.Equal({"Album One", "Album Two", "broken.mpg", "Empty", "readme.txt", "Videos"}, Texts(nodCD))
       Assert.Equal(4, Child(nodCD, "Videos").Nodes.Count)
     Finally
       OBJfrmReadCD.chkRemoveEmptyFolder.Checked = True
       OBJfrmReadCD.chkFolderTime.Checked = True
     End Try
+  End Sub
+
+  ''' <summary>
+  ''' A device with a single matching file is read; a later device with none ends the read, and
+  ''' the CD keeps what the earlier one gave.
+  ''' </summary>
+  <Fact>
+  Public Sub DevicesWithOneOrNoMatchingFile()
+    Dim sOne As String = NewFolder("One"), sNone As String = NewFolder("None")
+    File.Copy(DataFile("song.mp3"), Path.Combine(sOne, "single.mp3"))
+    File.WriteAllText(Path.Combine(sNone, "notes.txt"), "notes")
+    Dim nodCD As TreeNode = ReadDevices(sOne & Path.PathSeparator & sNone, "", {"MP3"})
+    Assert.Contains(sLog, Function(s) s IsNot Nothing AndAlso s.Contains("No matching files found in device " & sNone))
+    Assert.Equal({"single.mp3"}, Texts(nodCD))
+    Assert.Equal("1", OBJfrmMain.stpanCDsCount.Text)
   End Sub
 
   <Fact>

@@ -28,11 +28,12 @@ Friend Module TestSetup
 
   ''' <summary>
   ''' Empties the tree, with the icons loaded as at start. The reading thread steps the main
-  ''' window's progress bar through Invoke, which needs the window's handle; the main window need
-  ''' not be shown for it.
+  ''' window's progress bar through Invoke, which needs the window's handle, and the tree selects
+  ''' as on screen only with its own; the main window need not be shown for them.
   ''' </summary>
   Sub ClearTree()
     Dim hHandle As IntPtr = OBJfrmMain.Handle
+    hHandle = OBJfrmMain.treeMain.Handle
     CopyIcons()
     RefreshIconsLists()
     OBJfrmMain.treeMain.Nodes.Clear()
