@@ -122,8 +122,7 @@ Partial Public Class frmSearch
     End Sub
 
     Private Sub txtSearchValue_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchValue.KeyDown
-        ' Key code 13 is Enter, so pressing it in the text box runs the same code as the Search
-        ' button.
-        If e.KeyCode = 13 Then btnSearch_Click(sender, e)
+        ' Pressing Enter in the text box runs the same code as the Search button.
+        If e.KeyCode = Keys.Enter Then btnSearch_Click(sender, e)
     End Sub
 End Class
