@@ -13,7 +13,7 @@ Partial Class frmAbout
     Friend WithEvents picAbout As System.Windows.Forms.PictureBox
     Friend WithEvents lblT1 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkHomepage As System.Windows.Forms.LinkLabel
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -27,7 +27,7 @@ Partial Class frmAbout
         Me.picAbout = New System.Windows.Forms.PictureBox
         Me.lblT1 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
+        Me.lnkHomepage = New System.Windows.Forms.LinkLabel
         Me.SuspendLayout()
         '
         'picAbout
@@ -65,21 +65,21 @@ Partial Class frmAbout
         Me.Label1.Text = "V0.5 (Nov' 2006)"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LinkLabel1
+        'lnkHomepage
         '
-        Me.LinkLabel1.Location = New System.Drawing.Point(0, 160)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(160, 23)
-        Me.LinkLabel1.TabIndex = 3
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "JALRENIA Official Homapge"
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lnkHomepage.Location = New System.Drawing.Point(0, 160)
+        Me.lnkHomepage.Name = "lnkHomepage"
+        Me.lnkHomepage.Size = New System.Drawing.Size(160, 23)
+        Me.lnkHomepage.TabIndex = 3
+        Me.lnkHomepage.TabStop = True
+        Me.lnkHomepage.Text = "JALRENIA Official Homapge"
+        Me.lnkHomepage.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'frmAbout
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(166, 183)
-        Me.Controls.Add(Me.LinkLabel1)
+        Me.Controls.Add(Me.lnkHomepage)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblT1)
         Me.Controls.Add(Me.picAbout)

@@ -1,6 +1,6 @@
 Public Class frmAbout
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub lnkHomepage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkHomepage.LinkClicked
         ' Hands the homepage address to Explorer, which opens it outside the application.
         Shell("Explorer.exe " + "http://www.homepage.example/index.html", AppWinStyle.NormalFocus)
     End Sub

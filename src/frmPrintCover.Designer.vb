@@ -64,7 +64,7 @@ Partial Class frmPrintCover
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents btnSaveCoverTemp As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnOpenCoverTemplate As System.Windows.Forms.Button
     Friend WithEvents btnDeleteCoverTemplate As System.Windows.Forms.Button
     Friend WithEvents conmnuitmFoldersList As System.Windows.Forms.ContextMenu
     Friend WithEvents conmnuitmFolderAdd As System.Windows.Forms.MenuItem
@@ -129,7 +129,7 @@ Partial Class frmPrintCover
         Me.chkAutoUpdate = New System.Windows.Forms.CheckBox
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.btnSaveCoverTemp = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnOpenCoverTemplate = New System.Windows.Forms.Button
         Me.btnDeleteCoverTemplate = New System.Windows.Forms.Button
         Me.grpCoversTemp = New System.Windows.Forms.GroupBox
         Me.cmdCoverTemplate = New System.Windows.Forms.ComboBox
@@ -626,14 +626,14 @@ Partial Class frmPrintCover
         Me.btnSaveCoverTemp.Text = "Save"
         Me.ToolTip1.SetToolTip(Me.btnSaveCoverTemp, "Save current cover template")
         '
-        'Button1
+        'btnOpenCoverTemplate
         '
-        Me.Button1.Location = New System.Drawing.Point(8, 40)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(64, 23)
-        Me.Button1.TabIndex = 30
-        Me.Button1.Text = "Open"
-        Me.ToolTip1.SetToolTip(Me.Button1, "Save current cover template")
+        Me.btnOpenCoverTemplate.Location = New System.Drawing.Point(8, 40)
+        Me.btnOpenCoverTemplate.Name = "btnOpenCoverTemplate"
+        Me.btnOpenCoverTemplate.Size = New System.Drawing.Size(64, 23)
+        Me.btnOpenCoverTemplate.TabIndex = 30
+        Me.btnOpenCoverTemplate.Text = "Open"
+        Me.ToolTip1.SetToolTip(Me.btnOpenCoverTemplate, "Save current cover template")
         '
         'btnDeleteCoverTemplate
         '
@@ -649,7 +649,7 @@ Partial Class frmPrintCover
         Me.grpCoversTemp.Controls.Add(Me.cmdCoverTemplate)
         Me.grpCoversTemp.Controls.Add(Me.Label11)
         Me.grpCoversTemp.Controls.Add(Me.btnSaveCoverTemp)
-        Me.grpCoversTemp.Controls.Add(Me.Button1)
+        Me.grpCoversTemp.Controls.Add(Me.btnOpenCoverTemplate)
         Me.grpCoversTemp.Controls.Add(Me.btnDeleteCoverTemplate)
         Me.grpCoversTemp.Location = New System.Drawing.Point(8, 488)
         Me.grpCoversTemp.Name = "grpCoversTemp"

@@ -290,7 +290,7 @@ Public Class frmPrintCover
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnOpenCoverTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenCoverTemplate.Click
         Dim objOFD As New OpenFileDialog
         objOFD.Filter = "CDDB Cover Template File (*.cct)|*.cct"
         objOFD.Title = "Open CDDB Cover Template from file."

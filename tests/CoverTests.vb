@@ -177,7 +177,7 @@ Public Class CoverTests
     Dim sLog As String = Path.Combine(NewFolder("explorer"), "explorer.log")
     Environment.SetEnvironmentVariable("CDDB_EXPLORER_LOG", sLog)
     Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs")) & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
-    Raise(OBJfrmAbout.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(OBJfrmAbout.LinkLabel1.Links(0)))
+    Raise(OBJfrmAbout.lnkHomepage, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(OBJfrmAbout.lnkHomepage.Links(0)))
     For i As Integer = 1 To 100
       If File.Exists(sLog) Then Exit For
       Threading.Thread.Sleep(50)
