@@ -231,16 +231,16 @@ Public Class frmMain
     Sub RenameItem(ByVal sCollectionName As String, ByVal iCollectionImageIndex As Integer, Optional ByVal iCDIndex As Integer = -1)
         ' -1 means a node that is not a CD; its text is set with no "CDnnn " prefix.
         If iCDIndex <> -1 Then
-            Dim sIndex As String
+            Dim sNodeText As String
             ' Pads to three digits, for example 7 gives "CD007 Name" and 42 gives "CD042 Name".
             If iCDIndex < 10 Then
-                sIndex = "CD00" & CStr(iCDIndex) & " " & sCollectionName
+                sNodeText = "CD00" & CStr(iCDIndex) & " " & sCollectionName
             ElseIf iCDIndex < 100 Then
-                sIndex = "CD0" & CStr(iCDIndex) & " " & sCollectionName
+                sNodeText = "CD0" & CStr(iCDIndex) & " " & sCollectionName
             Else
-                sIndex = "CD" & CStr(iCDIndex) & " " & sCollectionName
+                sNodeText = "CD" & CStr(iCDIndex) & " " & sCollectionName
             End If
-            treeMain.SelectedNode.Text = sIndex
+            treeMain.SelectedNode.Text = sNodeText
         Else
             treeMain.SelectedNode.Text = sCollectionName
         End If
@@ -382,15 +382,15 @@ Public Class frmMain
         Dim bFileShouldRead As Boolean
         Dim DrInfo As New System.IO.DirectoryInfo(sFolder)
         Dim DrNext As System.IO.DirectoryInfo
-        Dim DrTmp As System.IO.FileInfo
+        Dim FileTmp As System.IO.FileInfo
         Dim LvItem As ListViewItem
         Dim sDefaultExtraInfoString As String = OBJfrmReadCD.txtExtraInfoString.Text
         Dim nodTmpNode As TreeNode
-        Dim dblDurationMin As Integer = 0
-        Dim dblDurationSec As Integer = 0
+        Dim iDurationMin As Integer = 0
+        Dim iDurationSec As Integer = 0
 
         Try
-            For Each DrTmp In DrInfo.GetFiles
+            For Each FileTmp In DrInfo.GetFiles
                 bFileShouldRead = False
                 'If the listbox is empty
                 If OBJfrmReadCD.lstFileTypes.CheckedItems.Count < 1 Then
@@ -399,7 +399,7 @@ Public Class frmMain
                 Else
                     'Else check if the extension is selected for reading
                     For Each LvItem In OBJfrmReadCD.lstFileTypes.CheckedItems
-                        If LvItem.Text = UCase(DrTmp.Extension.Replace(".", "")) Then
+                        If LvItem.Text = UCase(FileTmp.Extension.Replace(".", "")) Then
                             bFileShouldRead = True
                             Exit For
                         End If
@@ -412,9 +412,9 @@ Public Class frmMain
                             'Start from the extra info template for every file
                             sDefaultExtraInfoString = OBJfrmReadCD.txtExtraInfoString.Text
                             'Insert the file size info into extra info
-                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%S", CStr(DrTmp.Length / 1000) & "Kb")
-                            If LCase(DrTmp.Extension) = ".mp3" Then
-                                m_UltraID3.Read(DrTmp.FullName)
+                            sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%S", CStr(FileTmp.Length / 1000) & "Kb")
+                            If LCase(FileTmp.Extension) = ".mp3" Then
+                                m_UltraID3.Read(FileTmp.FullName)
 
                                 sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%A", m_UltraID3.Artist)
                                 sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%M", m_UltraID3.Album)
@@ -430,19 +430,19 @@ Public Class frmMain
                                 sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%G", m_UltraID3.Genre)
                                 sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%N", m_UltraID3.TrackNum)
 
-                                dblDurationMin += m_UltraID3.Duration.Minutes
-                                dblDurationSec += m_UltraID3.Duration.Seconds
+                                iDurationMin += m_UltraID3.Duration.Minutes
+                                iDurationSec += m_UltraID3.Duration.Seconds
                                 ' Each track adds fewer than 60 seconds to a total already below 60,
                                 ' so one carry is always enough.
-                                If dblDurationSec >= 60 Then
-                                    dblDurationSec = dblDurationSec - 60
-                                    dblDurationMin += 1
+                                If iDurationSec >= 60 Then
+                                    iDurationSec = iDurationSec - 60
+                                    iDurationMin += 1
                                 End If
                             End If
 
-                            If LCase(DrTmp.Extension) = ".avi" Or LCase(DrTmp.Extension) = ".mov" Or LCase(DrTmp.Extension) = ".mpg" Then
+                            If LCase(FileTmp.Extension) = ".avi" Or LCase(FileTmp.Extension) = ".mov" Or LCase(FileTmp.Extension) = ".mpg" Then
                                 Dim cs As New csMovieLibraryPro.csMovieLibrary()
-                                cs.filename = DrTmp.FullName
+                                cs.filename = FileTmp.FullName
                                 cs.openMovie()
                                 Dim sSize As String = cs.getDefaultSizeLocation.Replace("0 0 ", "")
                                 sDefaultExtraInfoString = sDefaultExtraInfoString.Replace("%R", sSize.Replace(" ", "x"))
@@ -452,12 +452,12 @@ Public Class frmMain
                             sDefaultExtraInfoString = ""
                         End If
                     Catch ex As Exception
-                        MsgLog(DrTmp.FullName & " - " & ex.Message, False)
+                        MsgLog(FileTmp.FullName & " - " & ex.Message, False)
                         sDefaultExtraInfoString = ""
                     End Try
                     ' The extra info follows the file name with no separator, so the template must
                     ' supply its own spacing.
-                    nodTmpNode = New TreeNode(DrTmp.Name & sDefaultExtraInfoString)
+                    nodTmpNode = New TreeNode(FileTmp.Name & sDefaultExtraInfoString)
                     nodTmpNode.ImageIndex = 1
                     nodRoot.Nodes.Add(nodTmpNode)
                     prgMain.Invoke(Sub() prgMain.Value += 1)
@@ -465,11 +465,11 @@ Public Class frmMain
             Next
             ' The folder total is added only when both minutes and seconds are non-zero. For
             ' example, 12 min 7 s gives " [12:07]", and exactly 5:00 gets no label.
-            If dblDurationSec > 0 And dblDurationMin > 0 And OBJfrmReadCD.chkFolderTime.Checked Then
-                If dblDurationSec < 10 Then
-                    nodRoot.Text = nodRoot.Text & " [" & CStr(dblDurationMin) & ":0" & CStr(dblDurationSec) & "]"
+            If iDurationSec > 0 And iDurationMin > 0 And OBJfrmReadCD.chkFolderTime.Checked Then
+                If iDurationSec < 10 Then
+                    nodRoot.Text = nodRoot.Text & " [" & CStr(iDurationMin) & ":0" & CStr(iDurationSec) & "]"
                 Else
-                    nodRoot.Text = nodRoot.Text & " [" & CStr(dblDurationMin) & ":" & CStr(dblDurationSec) & "]"
+                    nodRoot.Text = nodRoot.Text & " [" & CStr(iDurationMin) & ":" & CStr(iDurationSec) & "]"
                 End If
             End If
             For Each DrNext In DrInfo.GetDirectories

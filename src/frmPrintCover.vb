@@ -224,23 +224,23 @@ Public Class frmPrintCover
     ''' <summary>
     ''' Centers the 477 by 477 preview on the page, in hundredths of an inch. PaperSize keeps
     ''' portrait dimensions while the page is landscape, so the offset from Height becomes X and the
-    ''' offset from Width becomes Y. For Letter, 850 by 1100: bleft is CInt(186.5) = 186 and btop is
+    ''' offset from Width becomes Y. For Letter, 850 by 1100: iLeft is CInt(186.5) = 186 and iTop is
     ''' CInt(311.5) = 312, giving x 312, y 186 on a 1100 by 850 page. picCDCover.Image is set only
     ''' by RefreshCover, so a refresh must have run before printing.
     ''' </summary>
     Private Sub PD_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage
-        Dim bleft, btop, FormWidth, FormHeight As Integer
+        Dim iLeft, iTop, iCoverWidth, iCoverHeight As Integer
         With PD.DefaultPageSettings.PaperSize
-            Dim r1 As Rectangle ' Rectangle object
-            FormHeight = 477
-            FormWidth = 477 ' decide image size 
-            bleft = CInt((.Width - FormWidth) / 2)
-            btop = CInt((.Height - FormHeight) / 2)
+            Dim rctCover As Rectangle ' Rectangle object
+            iCoverHeight = 477
+            iCoverWidth = 477 ' decide image size 
+            iLeft = CInt((.Width - iCoverWidth) / 2)
+            iTop = CInt((.Height - iCoverHeight) / 2)
             ' setup dimensions of where image will be placed 
-            r1 = New Rectangle(btop, bleft, FormHeight, FormWidth)
+            rctCover = New Rectangle(iTop, iLeft, iCoverHeight, iCoverWidth)
             ' draw the image into the graphics object 
-            e.Graphics.DrawImage(picCDCover.Image, r1)
-            e.Graphics.DrawRectangle(Pens.Silver, r1) ' put a border around the image 
+            e.Graphics.DrawImage(picCDCover.Image, rctCover)
+            e.Graphics.DrawRectangle(Pens.Silver, rctCover) ' put a border around the image 
         End With
     End Sub
 
@@ -343,10 +343,10 @@ Public Class frmPrintCover
     End Sub
 
     Private Sub conmnuitmFolderAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conmnuitmFolderAdd.Click
-        Dim itmNew As String
-        itmNew = InputBox("Enter a name for the new item:", "Add folder item", "NewItem")
+        Dim sNewItem As String
+        sNewItem = InputBox("Enter a name for the new item:", "Add folder item", "NewItem")
         ' An empty name adds nothing. InputBox also returns an empty name on Cancel.
-        If itmNew <> "" Then lstFolders.Items.Add(itmNew)
+        If sNewItem <> "" Then lstFolders.Items.Add(sNewItem)
     End Sub
 
     Private Sub conmnuitmFolderRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conmnuitmFolderRemove.Click
@@ -391,11 +391,11 @@ Public Class frmPrintCover
         If e.Button = MouseButtons.Left Then
             bMouseButton = False
             lblItemMovableLabel.Visible = False
-            Dim iSwapIndex As String
+            Dim sSwapItem As String
             If lstFolders.IndexFromPoint(New Point(e.X, e.Y)) <> -1 And iItemIndex <> -1 Then
-                iSwapIndex = lstFolders.Items(lstFolders.IndexFromPoint(New Point(e.X, e.Y)))
+                sSwapItem = lstFolders.Items(lstFolders.IndexFromPoint(New Point(e.X, e.Y)))
                 lstFolders.Items(lstFolders.IndexFromPoint(New Point(e.X, e.Y))) = lblItemMovableLabel.Text
-                lstFolders.Items(iItemIndex) = iSwapIndex
+                lstFolders.Items(iItemIndex) = sSwapItem
             End If
             iItemIndex = -1
             If chkAutoUpdate.Checked Then Call RefreshCover()
@@ -417,22 +417,22 @@ Public Class frmPrintCover
 #End Region
 
     Private Sub conmnuitmFolderRename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conmnuitmFolderRename.Click
-        Dim itmNew As String
-        itmNew = InputBox("Type a new item title:", "Rename item", lstFolders.SelectedItem)
+        Dim sNewItem As String
+        sNewItem = InputBox("Type a new item title:", "Rename item", lstFolders.SelectedItem)
         ' Cancel returns an empty string, which leaves the item unchanged.
-        If itmNew <> "" AndAlso lstFolders.SelectedIndex <> -1 Then lstFolders.Items(lstFolders.SelectedIndex) = itmNew
+        If sNewItem <> "" AndAlso lstFolders.SelectedIndex <> -1 Then lstFolders.Items(lstFolders.SelectedIndex) = sNewItem
     End Sub
 
     Private Sub btnBrowseFolders_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBrowseFolders.Click
-        Dim ttt As TreeNode
+        Dim nodFolder As TreeNode
         With OBJfrmReselectFolders
             If Not OBJfrmMain.treeMain.Nodes.Item(iSelectedNode) Is Nothing Then
                 .treeFolders.Nodes.Clear()
                 .lblCDTitle.Text = OBJfrmMain.treeMain.Nodes.Item(iSelectedNode).Text
-                For Each ttt In OBJfrmMain.treeMain.Nodes.Item(iSelectedNode).Nodes
+                For Each nodFolder In OBJfrmMain.treeMain.Nodes.Item(iSelectedNode).Nodes
                     ' Clones are added because a TreeNode can belong to only one tree, and the
                     ' main tree keeps its own nodes.
-                    .treeFolders.Nodes.Add(ttt.Clone)
+                    .treeFolders.Nodes.Add(nodFolder.Clone)
                 Next
                 .Show()
             Else

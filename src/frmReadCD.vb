@@ -14,12 +14,12 @@ Public Class frmReadCD
     ''' </summary>
     Public Sub InitDrives()
         Dim itmX As ListViewItem
-        Dim y As String
+        Dim sDrive As String
         Dim drives() As String = Environment.GetLogicalDrives
 
         lstDrives.Items.Clear()
-        For Each y In drives
-            itmX = New ListViewItem(y)
+        For Each sDrive In drives
+            itmX = New ListViewItem(sDrive)
             lstDrives.Items.Add(itmX)
         Next
     End Sub

@@ -11,12 +11,12 @@ Module modDriveInfo
   '******************************************************************************************************\
   '**
   Public Sub DriveExtraInfo()
-    Dim oCol As New Scripting.FileSystemObject
+    Dim oFSO As New Scripting.FileSystemObject
     Dim oDrive As Drive
     Dim oitmDrive As ListViewItem
     Dim sFreeSpace As String
 
-    For Each oDrive In oCol.Drives
+    For Each oDrive In oFSO.Drives
       ' After an error, execution continues at the next statement, so a drive without a disc is
       ' still handled.
       On Error Resume Next

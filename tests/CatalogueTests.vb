@@ -5,7 +5,7 @@ Public Class CatalogueTests
   ''' </summary>
   Private Sub MakeTree()
     ClearTree()
-    panSearchHidden()
+    HideResultsAndClearSelection()
     With OBJfrmMain.treeMain.Nodes
       .Add(New TreeNode("CD007 Seven", {New TreeNode("Music", {New TreeNode("Disc 1", {New TreeNode("Song One.mp3", 1, 1)})})}) With {.ImageIndex = 2})
       .Add(New TreeNode("CD042 Forty", {New TreeNode("SONG Loud.mp3", 1, 1)}))
@@ -13,7 +13,7 @@ Public Class CatalogueTests
     End With
   End Sub
 
-  Private Sub panSearchHidden()
+  Private Sub HideResultsAndClearSelection()
     OBJfrmMain.panSearchResults.Visible = False
     OBJfrmMain.treeMain.SelectedNode = Nothing
   End Sub
