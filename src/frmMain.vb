@@ -35,7 +35,6 @@ Public Class frmMain
 
     Sub SaveDBFolder(Optional ByVal sFolderPath As String = "")
         Dim tvTmp As TreeView
-        Dim iCounter As Integer = 1
         Dim node As TreeNode
         Dim sFilename As String
         If sFolderPath = "" Then
@@ -62,7 +61,6 @@ Public Class frmMain
             tvTmp = New TreeView
             tvTmp.Nodes.Add(node.Clone)
             TreeViewDataAccess.SaveTreeViewData(tvTmp, sFolderPath & "\" & sFilename & ".xml")
-            iCounter = iCounter + 1
             node = Nothing
         Next
         OBJfrmMain.Text = "CDDB - " & sDBFileName

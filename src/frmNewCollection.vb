@@ -7,10 +7,10 @@ Public Class frmNewCollection
         If numCDIndex.Visible Then
             ' The label holds a 1-based list position, so subtracting 1 gives the 0-based icon
             ' index; "3" becomes 2.
-            OBJfrmMain.RenameItem(txtCollectionName.Text, CInt(CDbl(lblIconNumber.Text) - 1), CInt(numCDIndex.Value))
+            OBJfrmMain.RenameItem(txtCollectionName.Text, CInt(lblIconNumber.Text) - 1, CInt(numCDIndex.Value))
         Else
             ' -1 is passed when the CD index field is hidden.
-            OBJfrmMain.RenameItem(txtCollectionName.Text, CInt(CDbl(lblIconNumber.Text) - 1), -1)
+            OBJfrmMain.RenameItem(txtCollectionName.Text, CInt(lblIconNumber.Text) - 1, -1)
         End If
 
         ' If any changes have been done, set Need Save On Exit

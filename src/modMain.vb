@@ -118,7 +118,7 @@ Module modMain
         .numPicBackWidth.Value = CDec(objReader.ReadLine)
         .numPicBackHeight.Value = CDec(objReader.ReadLine)
 
-        .txtBackgroundImage.Text = CStr(objReader.ReadLine)
+        .txtBackgroundImage.Text = objReader.ReadLine
 
         .lblFolderFont.Text = "Name: " & fntFolder.FontFamily.Name & ", Bold: " & fntFolder.Bold & ", Size: " & fntFolder.Size
         .lblTitleFont.Text = "Name: " & fntTitle.FontFamily.Name & ", Bold: " & fntTitle.Bold & ", Size: " & fntTitle.Size
